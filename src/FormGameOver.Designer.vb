@@ -86,7 +86,6 @@ Partial Class FormGameOver
         'MenuGameOverMusic
         '
         Me.MenuGameOverMusic.Checked = True
-        Me.MenuGameOverMusic.CheckOnClick = True
         Me.MenuGameOverMusic.CheckState = System.Windows.Forms.CheckState.Checked
         Me.MenuGameOverMusic.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MenuGameOverMusicSelect})
         Me.MenuGameOverMusic.Name = "MenuGameOverMusic"
@@ -101,7 +100,6 @@ Partial Class FormGameOver
         'MenuGameOverGameOver
         '
         Me.MenuGameOverGameOver.Checked = True
-        Me.MenuGameOverGameOver.CheckOnClick = True
         Me.MenuGameOverGameOver.CheckState = System.Windows.Forms.CheckState.Checked
         Me.MenuGameOverGameOver.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MenuGameOverGameOverSelect})
         Me.MenuGameOverGameOver.Name = "MenuGameOverGameOver"

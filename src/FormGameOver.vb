@@ -102,8 +102,9 @@ Public Class FormGameOver
     End Sub
 
     Private Sub MenuGameOverMusict_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuGameOverMusic.Click
-        ' With CheckOnClick, Checked has already toggled before Click runs, so this reads the new
-        ' state.
+        ' The click toggles the check itself: Mono's CheckOnClick does not reach an item that
+        ' has a drop-down.
+        MenuGameOverMusic.Checked = Not MenuGameOverMusic.Checked
         MenuGameOverMusicSelect.Enabled = MenuGameOverMusic.Checked
         FormMain.gameovermusicplay = MenuGameOverMusic.Checked
     End Sub
@@ -124,6 +125,7 @@ Public Class FormGameOver
     End Sub
 
     Private Sub MenuGameOverGameComplete_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuGameOverGameOver.Click
+        MenuGameOverGameOver.Checked = Not MenuGameOverGameOver.Checked
         Me.PictureBoxGameOver.Visible = MenuGameOverGameOver.Checked
         MenuGameOverGameOverSelect.Enabled = MenuGameOverGameOver.Checked
         FormMain.gameovergameovershow = MenuGameOverGameOver.Checked

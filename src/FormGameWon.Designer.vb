@@ -86,7 +86,6 @@ Partial Class FormGameWon
         'MenuGameWonMusic
         '
         Me.MenuGameWonMusic.Checked = True
-        Me.MenuGameWonMusic.CheckOnClick = True
         Me.MenuGameWonMusic.CheckState = System.Windows.Forms.CheckState.Checked
         Me.MenuGameWonMusic.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MenuGameWonMusicSelect})
         Me.MenuGameWonMusic.Name = "MenuGameWonMusic"
@@ -101,7 +100,6 @@ Partial Class FormGameWon
         'MenuGameWonGameComplete
         '
         Me.MenuGameWonGameComplete.Checked = True
-        Me.MenuGameWonGameComplete.CheckOnClick = True
         Me.MenuGameWonGameComplete.CheckState = System.Windows.Forms.CheckState.Checked
         Me.MenuGameWonGameComplete.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MenuGameWonGameCompleteSelect})
         Me.MenuGameWonGameComplete.Name = "MenuGameWonGameComplete"

@@ -94,8 +94,9 @@ Public Class FormGameWon
         End Try
     End Sub
     Private Sub MenuGameWonMusic_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuGameWonMusic.Click
-        ' CheckOnClick has already flipped Checked before Click is raised, so this reads the new
-        ' state.
+        ' The click toggles the check itself: Mono's CheckOnClick does not reach an item that
+        ' has a drop-down.
+        MenuGameWonMusic.Checked = Not MenuGameWonMusic.Checked
         MenuGameWonMusicSelect.Enabled = MenuGameWonMusic.Checked
         FormMain.gamewonmusicplay = MenuGameWonMusic.Checked
     End Sub
@@ -114,6 +115,7 @@ Public Class FormGameWon
         End Try
     End Sub
     Private Sub MenuGameWonGameComplete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuGameWonGameComplete.Click
+        MenuGameWonGameComplete.Checked = Not MenuGameWonGameComplete.Checked
         PictureBoxGameComplete.Visible = MenuGameWonGameComplete.Checked
         MenuGameWonGameCompleteSelect.Enabled = MenuGameWonGameComplete.Checked
         FormMain.gamewongamecompleteshow = MenuGameWonGameComplete.Checked
