@@ -48,11 +48,12 @@ Public Class FormMain
     End Sub
 
     Public Sub LoadGameOver()
-        gameoverbackground = IO.Path.Combine(Application.StartupPath, "Default", "gameover.png")
-        gameovermusic = IO.Path.Combine(Application.StartupPath, "Default", "gameover.wav")
+        Dim folder As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Default")
+        gameoverbackground = IO.Path.Combine(folder, "gameover.png")
+        gameovermusic = IO.Path.Combine(folder, "gameover.wav")
         gameovermusicplay = True
         gameovergameovershow = True
-        gameovergameoverHUD = IO.Path.Combine(Application.StartupPath, "Default", "gameoverHUD.png")
+        gameovergameoverHUD = IO.Path.Combine(folder, "gameoverHUD.png")
         gameovergameoverHUDx = 50
         gameovergameoverHUDy = 50
 
@@ -65,11 +66,12 @@ Public Class FormMain
     End Sub
 
     Public Sub LoadGameWon()
-        gamewonbackground = IO.Path.Combine(Application.StartupPath, "Default", "gamewon.png")
-        gamewonmusic = IO.Path.Combine(Application.StartupPath, "Default", "gamewon.wav")
+        Dim folder As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Default")
+        gamewonbackground = IO.Path.Combine(folder, "gamewon.png")
+        gamewonmusic = IO.Path.Combine(folder, "gamewon.wav")
         gamewonmusicplay = True
         gamewongamecompleteshow = True
-        gamewongamecompleteHUD = IO.Path.Combine(Application.StartupPath, "Default", "gamecompleteHUD.png")
+        gamewongamecompleteHUD = IO.Path.Combine(folder, "gamecompleteHUD.png")
         gamewongamecompleteHUDx = 50
         gamewongamecompleteHUDy = 50
 
