@@ -15,6 +15,11 @@ Module User
         Forms.FormGameWon = Nothing
         Forms.FormMain = Nothing
         Forms.FormMain.Show()
+        ' Mono's file dialog can deadlock when Open is clicked while it still makes thumbnails of
+        ' the images in its folder, so the dialogs open in an empty one.
+        Dim empty = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), "menu-test-dialog")).FullName
+        Forms.FormGameOver.OpenFileDialog.InitialDirectory = empty
+        Forms.FormGameWon.OpenFileDialog.InitialDirectory = empty
         Return Forms.FormMain
     End Function
 
