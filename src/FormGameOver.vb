@@ -93,6 +93,7 @@ Public Class FormGameOver
                 If imagethere.Width <> 1280 Or imagethere.Height <> 720 Then
                     MsgBox("The image you selected is not the default background size for FPS Creator. To avoid image stretching and distortion, you should use an HD image of 1280px x 720px.", , "Image Warning!")
                 End If
+                imagethere.Dispose()
                 Me.BackgroundImage = Image.FromFile(OpenFileDialog.FileName)
                 FormMain.gameoverbackground = OpenFileDialog.FileName
             End If
@@ -138,7 +139,9 @@ Public Class FormGameOver
         End With
         Try
             If OpenFileDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
+                Dim oldHUD As Image = Me.PictureBoxGameOver.Image
                 Me.PictureBoxGameOver.Image = Image.FromFile(OpenFileDialog.FileName)
+                If oldHUD IsNot Nothing Then oldHUD.Dispose()
                 ' The box takes the image's size, so the drag limits and centre percentages use
                 ' the real overlay size.
                 Me.PictureBoxGameOver.Size = Me.PictureBoxGameOver.Image.Size

@@ -86,6 +86,7 @@ Public Class FormGameWon
                 If (imgTest.Width <> 1280) Or (imgTest.Height <> 720) Then
                     MsgBox("The image you selected is not the default background size for FPS Creator. To avoid image stretching and distortion, you should use an HD image of 1280px x 720px.", MsgBoxStyle.OkOnly, "Image Warning!")
                 End If
+                imgTest.Dispose()
                 Me.BackgroundImage = Image.FromFile(OpenFileDialog.FileName)
                 FormMain.gamewonbackground = OpenFileDialog.FileName
             End If
@@ -127,7 +128,9 @@ Public Class FormGameWon
         End With
         Try
             If OpenFileDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
+                Dim oldHUD As Image = PictureBoxGameComplete.Image
                 PictureBoxGameComplete.Image = Image.FromFile(OpenFileDialog.FileName)
+                If oldHUD IsNot Nothing Then oldHUD.Dispose()
                 ' Matching the box to the image keeps the drag limits and center percentages true
                 ' to the image.
                 PictureBoxGameComplete.Size = PictureBoxGameComplete.Image.Size
