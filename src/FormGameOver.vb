@@ -102,7 +102,7 @@ Public Class FormGameOver
         End Try
     End Sub
 
-    Private Sub MenuGameOverMusict_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuGameOverMusic.Click
+    Private Sub MenuGameOverMusic_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuGameOverMusic.Click
         ' The click toggles the check itself: Mono's CheckOnClick does not reach an item that
         ' has a drop-down.
         MenuGameOverMusic.Checked = Not MenuGameOverMusic.Checked
@@ -125,7 +125,7 @@ Public Class FormGameOver
         End Try
     End Sub
 
-    Private Sub MenuGameOverGameComplete_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuGameOverGameOver.Click
+    Private Sub MenuGameOverGameOver_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuGameOverGameOver.Click
         MenuGameOverGameOver.Checked = Not MenuGameOverGameOver.Checked
         Me.PictureBoxGameOver.Visible = MenuGameOverGameOver.Checked
         MenuGameOverGameOverSelect.Enabled = MenuGameOverGameOver.Checked
